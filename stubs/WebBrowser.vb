@@ -48,7 +48,7 @@ Namespace Mono.WebKit
                 Case "Load"
                     result = True
                 Case "Go"
-                    If TypeOf callMessage.GetArg(0) Is String Then document = Fetch(CStr(callMessage.GetArg(0)))
+                    document = Fetch(CStr(callMessage.GetArg(0)))
                 Case "set_OuterHTML"
                     document = CStr(callMessage.GetArg(0))
                 Case "get_OuterHTML"
