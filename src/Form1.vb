@@ -18,7 +18,7 @@ Public Class Form1
             strHTML = System.Text.Encoding.GetEncoding("gbk").GetString(myByte, 0, myByte.Length)
             objXML.abort()
         Catch ex As Exception
-            ex.ToString()
+            MessageBox.Show(ex.Message)
             ' Callers get "error" instead of an exception. Button1_Click then fails the
             ' microscope-data check and shows message 2.
             Return "error"
@@ -37,7 +37,7 @@ Public Class Form1
             GetPage = BytesToBstr(http.ResponseBody)
             http = Nothing
         Catch ex As Exception
-            ex.ToString()
+            MessageBox.Show(ex.Message)
             ' On failure this returns "error2", which tells it apart from GetBody's "error".
             Return "error2"
         End Try
@@ -264,7 +264,7 @@ Public Class Form1
         淘点金 += "</script>" + vbCrLf
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub TextBox1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Leave
         ' The placeholder from Form1_Load and the empty text from TextBox1_Click are both
         ' accepted, so neither raises the warning.
         If InStr(Me.TextBox1.Text.ToLower, "taobao.com") Or InStr(Me.TextBox1.Text.ToLower, "tmall.com") Or Me.TextBox1.Text = "请输入店辅页或宝贝页地址！" Or Me.TextBox1.Text = "" Then

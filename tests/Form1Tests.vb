@@ -83,12 +83,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AddressBoxEmptiesOnClickAndWarnsOnOtherSites()
+    Public Sub AddressBoxEmptiesOnClickAndWarnsOnOtherSitesWhenLeft()
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.TextBox1, {EventArgs.Empty})
         Assert.Equal("", form.TextBox1.Text)
-        form.TextBox1.Text = "http://www.example.com/"
+        form.TextBox1.Focus()
+        For Each typed In "http://www.example.com/"
+            form.TextBox1.AppendText(typed)
+        Next
+        Assert.Empty(boxes)
+        form.Button1.Focus()
         Assert.StartsWith("你输入的页面地址有误", boxes.Single())
+        form.TextBox1.Focus()
         form.TextBox1.Text = Address("taobao.com")
+        form.Button1.Focus()
         Assert.Single(boxes)
     End Sub
 
@@ -126,7 +133,7 @@ Public Class Form1Tests
         form.TextBox1.Text = "http://www.example.com/"
         form.Button1.PerformClick()
         form.Button2.PerformClick()
-        Assert.Equal({"你", "1", "1"}, boxes.Select(Function(box) box.Substring(0, 1)))
+        Assert.Equal({"1", "1"}, boxes.Select(Function(box) box.Substring(0, 1)))
         form.TextBox1.Text = Address("taobao.com")
         For Each rejected In {({"<html><head></head></html>", "2"}), ({ShopPage("userid=1;"), "3"}), ({ShopPage("shopId=1;userid=123456789012345"), "4"}), ({ShopPage("shopId=1;"), "5"})}
             page = rejected(0)
