@@ -66,7 +66,7 @@ Public Class Form1
     End Function
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim body As String = ""
-        Dim arrScrollist As String = ""
+        Dim shopid As String = ""
         Dim userid As String = ""
         ' InStr returns the match position, so any nonzero result counts as True. taobao.com is
         ' tested first, so an address holding both names takes the Taobao path.
@@ -102,8 +102,8 @@ Public Class Form1
             ' Takes at most 14 characters after the first "shopid=" and keeps what comes before
             ' the first ";". For example "shopid=61234567;userid=..." gives "61234567;useri" and
             ' then "61234567". If there is no ";" in those 14 characters, the whole chunk is kept.
-            arrScrollist = Mid(Split(body, "shopid=")(1), 1, 14)
-            arrScrollist = Split(arrScrollist, ";")(0)
+            shopid = Mid(Split(body, "shopid=")(1), 1, 14)
+            shopid = Split(shopid, ";")(0)
         Else
             MessageBox.Show("3你输入的页面地址有误，请输入店辅页或宝贝页地址！如果您确认无误，请换本店的另一个页面查询！")
             Return
@@ -131,8 +131,8 @@ Public Class Form1
         If InStr(Me.TextBox1.Text.ToLower, "taobao.com") Then
             ' The shop number becomes the subdomain, as in shop61234567.taobao.com. 淘点金 is
             ' appended so its script runs in the same document.
-            Me.WebBrowser1.DocumentText = "<body><a href=""http://shop" + arrScrollist + ".taobao.com/ugo.htm?ali_trackid=2:YOUR_PID_1:YOUR_TRACK_ID""  target=""_blank""><span>点击领取淘宝红包</span></a>" + 淘点金 + "</body>"
-            System.Diagnostics.Process.Start("http://shop" + arrScrollist + ".taobao.com/ugo.htm?ali_trackid=2:YOUR_PID_1:YOUR_TRACK_ID")
+            Me.WebBrowser1.DocumentText = "<body><a href=""http://shop" + shopid + ".taobao.com/ugo.htm?ali_trackid=2:YOUR_PID_1:YOUR_TRACK_ID""  target=""_blank""><span>点击领取淘宝红包</span></a>" + 淘点金 + "</body>"
+            System.Diagnostics.Process.Start("http://shop" + shopid + ".taobao.com/ugo.htm?ali_trackid=2:YOUR_PID_1:YOUR_TRACK_ID")
         ElseIf InStr(Me.TextBox1.Text.ToLower, "tmall.com") Then
             Me.WebBrowser1.DocumentText = "<a href=""http://ff.win.taobao.com/promotionOld.htm?id=" + userid + "#0""  target=""_blank"">点击领取天猫优惠券</a>"
         Else
@@ -168,7 +168,7 @@ Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim body As String = ""
-        Dim arrScrollist As String = ""
+        Dim shopid As String = ""
         Dim userid As String = ""
         '获取天猫店的优惠券'
         body = WebBrowser2.DocumentText()
@@ -189,8 +189,8 @@ Public Class Form1
             Return
         End If
         If (InStr(body, "shopid=")) Then
-            arrScrollist = Mid(Split(body, "shopid=")(1), 1, 14)
-            arrScrollist = Split(arrScrollist, ";")(0)
+            shopid = Mid(Split(body, "shopid=")(1), 1, 14)
+            shopid = Split(shopid, ";")(0)
         Else
             Me.Timer1.Stop()
             MessageBox.Show("3你输入的页面地址有误，请输入店辅页或宝贝页地址！如果您确认无误，请换本店的另一个页面查询！")
