@@ -162,7 +162,6 @@ Public Class Form1
     End Sub
 
     Private Sub TextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Click
-        ' Clearing the box also raises TextChanged with empty text.
         Me.TextBox1.Text = ""
     End Sub
 
