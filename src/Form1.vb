@@ -26,8 +26,6 @@ Public Class Form1
         Return strHTML
     End Function
     Function GetPage(url)
-        '初始化页面数据的空变量
-        Dim data
         Dim http
         http = CreateObject("MSXML2.XMLHTTP") '初始化http控件
         Try
